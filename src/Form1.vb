@@ -25,19 +25,19 @@ Partial Public Class Form1
     Private Sub SetRGBColor()
         ' Convert.ToByte limits each box to 0–255. Empty or non-numeric text throws
         ' FormatException, and values outside that range throw OverflowException.
-        AxColorPickerCtrl1.R_Value = CShort(Convert.ToByte(Me.textBox_R.Text))
-        AxColorPickerCtrl1.G_Value = CShort(Convert.ToByte(Me.textBox_G.Text))
-        AxColorPickerCtrl1.B_Value = CShort(Convert.ToByte(Me.textBox_B.Text))
+        AxColorPickerCtrl1.R_Value = Convert.ToByte(Me.textBox_R.Text)
+        AxColorPickerCtrl1.G_Value = Convert.ToByte(Me.textBox_G.Text)
+        AxColorPickerCtrl1.B_Value = Convert.ToByte(Me.textBox_B.Text)
         AxColorPickerCtrl1.Mode = ColorPickerLib.COLORMODE.MODE_RGB
     End Sub
 
     Private Sub SetCMYKColor()
         ' This uses the same byte conversion as SetRGBColor, so each CMYK box also accepts only
         ' 0–255.
-        AxColorPickerCtrl1.C_Value = CShort(Convert.ToByte(Me.textBox_C.Text))
-        AxColorPickerCtrl1.M_Value = CShort(Convert.ToByte(Me.textBox_M.Text))
-        AxColorPickerCtrl1.Y_Value = CShort(Convert.ToByte(Me.textBox_Y.Text))
-        AxColorPickerCtrl1.K_Value = CShort(Convert.ToByte(Me.textBox_K.Text))
+        AxColorPickerCtrl1.C_Value = Convert.ToByte(Me.textBox_C.Text)
+        AxColorPickerCtrl1.M_Value = Convert.ToByte(Me.textBox_M.Text)
+        AxColorPickerCtrl1.Y_Value = Convert.ToByte(Me.textBox_Y.Text)
+        AxColorPickerCtrl1.K_Value = Convert.ToByte(Me.textBox_K.Text)
         AxColorPickerCtrl1.Mode = ColorPickerLib.COLORMODE.MODE_CMYK
     End Sub
 
